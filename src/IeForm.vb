@@ -304,7 +304,7 @@ Public Class IeForm
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         browser.Navigate(My.Settings.home.IndexOf(0))
     End Sub
-    Private Sub browser_NewWindow(ByVal sender As System.Object, ByVal e As ComponentModel.CancelEventArgs) Handles browser.NewWindow
+    Private Sub browser_NewWindow(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles browser.NewWindow
         If My.Settings.NewWindowInTabOpen = True Then
             Dim link As HtmlElement = browser.Document.ActiveElement
             Dim linkurl As String = link.GetAttribute("href")
