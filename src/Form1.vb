@@ -62,7 +62,7 @@ Public Class Form1
         ' firstRun starts False, so the sound plays once and the flag is then saved as True.
         If Not My.Settings.firstRun Then
 
-            My.Computer.Audio.Play("data\ebx.m")
+            My.Computer.Audio.Play("data/ebx.m")
 
             My.Settings.firstRun = True
             My.Settings.Save()

@@ -489,7 +489,7 @@ Public Class IeForm
         Try
             ' The relative path resolves against the process's current directory, which need not
             ' be the program's folder.
-            Process.Start("helper\PrivacyCleaner.exe")
+            Process.Start("helper/PrivacyCleaner.exe")
         Catch ex As Exception
             MsgBox("An error has been occured when Global Browser is executing this command , please re-install Global Browser", MsgBoxStyle.Critical)
         End Try
