@@ -26,6 +26,10 @@ Public Class Form1
 
         ' This call is required by the designer.
         InitializeComponent()
+        ' Mono registers a menu item's shortcut (Ctrl+Q, Ctrl+N) only when the item is added with
+        ' its ShortcutKeys already set, and the designer sets them after adding the items.
+        ContextMenuStrip1.Items.Clear()
+        ContextMenuStrip1.Items.AddRange(New ToolStripItem() {CloseActiveTabToolStripMenuItem, OpenNewTabToolStripMenuItem})
         If Command().Contains("www.") Then
             command_line(Command().ToString)
         End If
