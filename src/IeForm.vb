@@ -159,10 +159,10 @@ Public Class IeForm
         For Each s As String In My.Settings.BlockedSites
             If url.Text = s Then
                 browser.DocumentText = My.Resources.BlcKtext
-            Else
-                browser.Navigate(url.Text)
+                Exit Sub
             End If
         Next
+        browser.Navigate(url.Text)
     End Sub
 
     Private Sub url_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles url.GotFocus
@@ -172,6 +172,13 @@ Public Class IeForm
     End Sub
     Private Sub url_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles url.LostFocus
         Me.AcceptButton = Nothing
+    End Sub
+    Private Sub url_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles url.KeyDown, searcher.KeyDown
+        ' Mono's ToolStrip keeps Enter from reaching the form's AcceptButton (go or sera), so the
+        ' boxes press it themselves.
+        If e.KeyCode = Keys.Enter AndAlso AcceptButton IsNot Nothing Then
+            AcceptButton.PerformClick()
+        End If
     End Sub
     Private Sub ToolStripTextBox2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles searcher.GotFocus
         ' The search box shows the engine name as idle text, so entering the box clears it and
@@ -243,10 +250,10 @@ Public Class IeForm
         For Each s As String In My.Settings.BlockedSites
             If url.Text.Contains(s) Then
                 browser.DocumentText = My.Resources.BlcKtext
-            Else
-                browser.Navigate(url.Text)
+                Exit Sub
             End If
         Next
+        browser.Navigate(url.Text)
     End Sub
 
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
@@ -302,7 +309,7 @@ Public Class IeForm
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        browser.Navigate(My.Settings.home.IndexOf(0))
+        browser.Navigate(My.Settings.home(0))
     End Sub
     Private Sub browser_NewWindow(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles browser.NewWindow
         If My.Settings.NewWindowInTabOpen = True Then
