@@ -454,8 +454,8 @@ Public Class IeForm
                     My.Settings.Save()
                     My.Settings.Reload()
                 Catch ex As Exception
-                    ExpDial.ShowDialog()
                     ExpDial.Box.Text = ex.Message
+                    ExpDial.ShowDialog()
                 End Try
 
             Case "EditBookmarksToolStripMenuItem"
@@ -516,8 +516,8 @@ Public Class IeForm
                     browser.Navigate(e.ClickedItem.Text)
             End Select
         Catch ex As Exception
-            ExpDial.ShowDialog()
             ExpDial.Box.Text = ex.Message
+            ExpDial.ShowDialog()
         End Try
     End Sub
 
