@@ -390,7 +390,7 @@ Public Class IeForm
     End Sub
 
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        OpenSettings.Show()
+        Settings.Show()
     End Sub
 
     Private Sub OpenMusicToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenMusicToolStripMenuItem.Click
