@@ -417,6 +417,7 @@ Public Class IeForm
         ' Any exception from showing the video player is swallowed, so a failure shows nothing to
         ' the user.
         Try
+            VideoPlayer.url = video
             VideoPlayer.Show()
         Catch ex As Exception
         End Try
