@@ -1,0 +1,91 @@
+Option Compare Text
+Namespace FireForm
+    ''' <summary>
+    ''' The tab of the "fire" engine: one WebBrowser page with an address box, back, forward and
+    ''' refresh, a bookmarks drop-down, a favourites bar and a search box. Form1 hands over the first
+    ''' page in urltogo, the saved lists in bookmarks, blcSite and favStrip, and the search engine in
+    ''' search_engine before Show. A blank tab gets none of them, and what is Nothing is skipped.
+    ''' </summary>
+    Public Class FireForm
+        Public urltogo As String
+        Public bookmarks As System.Collections.Specialized.StringCollection
+        Public blcSite As System.Collections.Specialized.StringCollection
+        Public favStrip As System.Collections.Specialized.StringCollection
+        Public search_engine As String
+
+        Private Sub FireForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+            If bookmarks IsNot Nothing Then
+                For Each bm As String In bookmarks
+                    BookmarksDropDownButton.DropDownItems.Add(bm)
+                Next
+            End If
+            If favStrip IsNot Nothing Then
+                For Each fav As String In favStrip
+                    ToolStrip2.Items.Add(fav)
+                Next
+            End If
+            If urltogo <> "" Then
+                browser.Navigate(urltogo)
+            End If
+        End Sub
+
+        Private Sub browser_Navigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles browser.Navigated
+            url.Text = browser.Url.ToString
+            Text = browser.DocumentTitle
+        End Sub
+
+        ''' <summary>
+        ''' Enter loads the typed address, or the block text when it holds an entry of blcSite.
+        ''' </summary>
+        Private Sub url_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles url.KeyDown
+            If e.KeyCode <> Keys.Enter Then
+                Exit Sub
+            End If
+            If blcSite IsNot Nothing Then
+                For Each s As String In blcSite
+                    If url.Text.Contains(s) Then
+                        browser.DocumentText = My.Resources.BlcKtext
+                        Exit Sub
+                    End If
+                Next
+            End If
+            browser.Navigate(url.Text)
+        End Sub
+
+        ''' <summary>
+        ''' Enter searches with search_engine, Google or Yahoo as IeForm.searchSelector does; any other
+        ''' engine leaves the page as it is.
+        ''' </summary>
+        Private Sub searcher_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles searcher.KeyDown
+            If e.KeyCode <> Keys.Enter Then
+                Exit Sub
+            End If
+            If search_engine = "Google" Then
+                browser.Navigate("http://www.google.com/search?q=" & Uri.EscapeDataString(searcher.Text) & "&ie=utf-8&oe=utf-8&=aq=t")
+            End If
+            If search_engine = "Yahoo" Then
+                browser.Navigate("http://search.yahoo.com/search?p=" & Uri.EscapeDataString(searcher.Text) & "&ie=utf")
+            End If
+        End Sub
+
+        Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+            browser.GoBack()
+        End Sub
+
+        Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+            browser.GoForward()
+        End Sub
+
+        Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+            browser.Refresh()
+        End Sub
+
+        Private Sub BookmarksDropDownButton_DropDownItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles BookmarksDropDownButton.DropDownItemClicked
+            browser.Navigate(e.ClickedItem.Text)
+        End Sub
+
+        Private Sub ToolStrip2_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ToolStrip2.ItemClicked
+            browser.Navigate(e.ClickedItem.Text)
+        End Sub
+    End Class
+End Namespace
