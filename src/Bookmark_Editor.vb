@@ -6,9 +6,7 @@ Public Class Bookmark_Editor
 
     Private Sub Bookmark_Editor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ListBox1.Items.Clear()
-        For Each bm As String In My.Settings.Bookmarks
-            ListBox1.Items.Add(bm)
-        Next
+        ListBox1.Items.AddRange(My.Settings.Bookmarks.Cast(Of Object).ToArray)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

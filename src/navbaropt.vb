@@ -7,9 +7,7 @@ Public Class navbaropt
     Private Sub navbaropt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CheckBox1.Checked = My.Settings.OpenFavBarItemInNewFuckngTab
         ListBox1.Items.Clear()
-        For Each fav As String In My.Settings.FavBar
-            ListBox1.Items.Add(fav)
-        Next
+        ListBox1.Items.AddRange(My.Settings.FavBar.Cast(Of Object).ToArray)
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
