@@ -116,9 +116,13 @@ Public Class PageToolsTests
 
     <Test> Public Sub MusicAndVideoFilesAreHandedToTheirPlayers()
         Dim tab As IeForm = Open(Page("a", "Page A"))
-        Dim chosen As Func(Of Boolean) = ChooseFile(Nothing)
-        tab.OpenMusicToolStripMenuItem.PerformClick()
-        Assert.That(chosen() And Not Application.OpenForms.OfType(Of MsnMusicPlayer).Any)
+        For Each command As ToolStripItem In {tab.OpenMusicToolStripMenuItem, tab.OpenVideoToolStripMenuItem}
+            Dim cancelled As Func(Of Boolean) = ChooseFile(Nothing)
+            command.PerformClick()
+            Assert.That(cancelled())
+        Next
+        Assert.That(Application.OpenForms.OfType(Of MsnMusicPlayer).Any Or Application.OpenForms.OfType(Of VideoPlayer).Any, Iz.False)
+        Dim chosen As Func(Of Boolean)
         For Each kind As String In {"song.mp3", "film.wmv"}
             Dim file As String = Path.Combine(Folder, kind)
             IO.File.WriteAllText(file, "")
