@@ -191,11 +191,6 @@ Module Drive
         Next
         XFlush(display)
     End Sub
-
-    ''' <summary>Invokes a private member of a form, as its event would.</summary>
-    Public Sub Raise(ByVal target As Object, ByVal handler As String, ByVal e As EventArgs)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {target, e})
-    End Sub
 End Module
 
 ''' <summary>
