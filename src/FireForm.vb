@@ -14,6 +14,10 @@ Namespace FireForm
         Public search_engine As String
 
         Private Sub FireForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+            ' Mono leaves a ToolStripTextBox's hosted box 1 px wide once its text is set after the
+            ' first layout; a minimum width keeps the designer's width.
+            url.Control.MinimumSize = New Size(300, 0)
+            searcher.Control.MinimumSize = New Size(120, 0)
             If bookmarks IsNot Nothing Then
                 For Each bm As String In bookmarks
                     BookmarksDropDownButton.DropDownItems.Add(bm)

@@ -24,6 +24,10 @@ Public Class IeForm
     Dim dragsitru As String
     Private Sub IeForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Icon = My.Resources.Globe
+        ' Mono's ToolStripTextBox sizes itself from its text and leaves its hosted box 1 px wide when
+        ' the text is set after the first layout; a minimum width keeps the designer's width.
+        url.Control.MinimumSize = New Size(300, 0)
+        searcher.Control.MinimumSize = New Size(100, 0)
         searcher.Text = My.Settings.searchEngine
         ' Favicon requests are made only when a network is reported available. Offline, the same
         ' entries are added as text-only items, so the menus still list every saved address.
@@ -176,7 +180,10 @@ Public Class IeForm
     Private Sub url_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles url.KeyDown, searcher.KeyDown
         ' Mono's ToolStrip keeps Enter from reaching the form's AcceptButton (go or sera), so the
         ' boxes press it themselves.
-        If e.KeyCode = Keys.Enter AndAlso AcceptButton IsNot Nothing Then
+        ' Enter in the search box searches whatever SmartClient has made the AcceptButton.
+        If e.KeyCode = Keys.Enter AndAlso sender Is searcher Then
+            sera.PerformClick()
+        ElseIf e.KeyCode = Keys.Enter AndAlso AcceptButton IsNot Nothing Then
             AcceptButton.PerformClick()
         End If
     End Sub
@@ -190,8 +197,11 @@ Public Class IeForm
     Private Sub ToolStripTextBox2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles searcher.LostFocus
         Me.AcceptButton = Nothing
         ' Leaving the box restores the engine name and discards any query that was typed but not
-        ' searched.
-        searcher.Text = My.Settings.searchEngine
+        ' searched. Under Mono a click on a tool strip item, such as the search button, first moves
+        ' the focus to ToolStrip1 (on Windows it stays in the box), so the query is kept for it.
+        If ActiveControl IsNot ToolStrip1 Then
+            searcher.Text = My.Settings.searchEngine
+        End If
     End Sub
     Private Sub browser_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles browser.DocumentCompleted
         ' favicon is called twice here, giving two web requests for the same icon: one for the

@@ -17,8 +17,7 @@ Public Class BrowserTabTests
     <Test> Public Sub EnterLoadsTheTypedAddressAndTheTabFollows()
         Dim tab As IeForm = Open(Page("a", "Page A"))
         Dim b As String = Page("b", "Page B Internet explorer")
-        tab.url.Focus()
-        tab.url.Text = b
+        TypeInto(tab.url, b)
         Press(tab.MdiParent, &HFF0D)
         RunUntil(Function() tab.Text = "Page B Global Browser", "the typed page")
         Assert.That(tab.url.Text, Iz.EqualTo(New Uri(b).ToString))
@@ -59,20 +58,24 @@ Public Class BrowserTabTests
 
     <Test> Public Sub SearchGoesToTheChosenEngineWhichIsSaved()
         Dim tab As IeForm = Open(Page("a", "Page A"))
-        tab.searcher.Text = "a b&c"
-        tab.sera.PerformClick()
+        Assert.That(tab.searcher.Text, Iz.EqualTo("Google"))
+        TypeInto(tab.searcher, "a b&c")
+        Press(tab.MdiParent, &HFF0D)
         WaitFor(Function() tab.browser.Url.AbsoluteUri.StartsWith("http://www.google.com/search?q=a%20b%26c&"), "Google")
         tab.YahooToolStripMenuItem.PerformClick()
         Assert.That(Saved.searchEngine, Iz.EqualTo("Yahoo"))
-        tab.searcher.Text = "x"
-        tab.ToolStripSplitButton1.PerformButtonClick()
-        WaitFor(Function() tab.url.Text.StartsWith("http://search.yahoo.com/search?p=x&"), "Yahoo")
-        tab.YouTubeToolStripMenuItem.PerformClick()
-        Assert.That(Saved.searchEngine & tab.searcher.Text, Iz.EqualTo("YouTubeYouTube"))
-        tab.searcher.Text = "y"
-        tab.sera.PerformClick()
-        Pump()
-        Assert.That(tab.url.Text, Does.StartWith("http://search.yahoo.com/search?p=x&"))
+        TypeInto(tab.searcher, "a b&c")
+        Dim search As ToolStripSplitButton = tab.ToolStripSplitButton1
+        ClickAt(tab.ToolStrip1, New Rectangle(search.Bounds.Location, search.ButtonBounds.Size))
+        WaitFor(Function() tab.browser.Url.AbsoluteUri.StartsWith("http://search.yahoo.com/search?p=a%20b%26c&"), "Yahoo")
+        For Each engine As ToolStripItem In {tab.GoogleToolStripMenuItem, tab.YouTubeToolStripMenuItem}
+            engine.PerformClick()
+            TypeInto(tab.searcher, If(engine Is tab.GoogleToolStripMenuItem, "", "y"))
+            Press(tab.MdiParent, &HFF0D)
+            Pump()
+            Assert.That(tab.browser.Url.AbsoluteUri, Does.StartWith("http://search.yahoo.com/search?p=a%20b%26c&"), engine.Text)
+        Next
+        Assert.That(Saved.searchEngine & tab.searcher.Text, Iz.EqualTo("YouTubey"))
     End Sub
 
     <Test> Public Sub BookmarksAreAddedGoneToKeptAndRemoved()

@@ -148,6 +148,9 @@ Module Drive
         WaitFor(Function() tab.Text = title, "the page " & title)
     End Sub
 
+    ''' <summary>One connection to the X display for every click and key press.</summary>
+    Private ReadOnly display As IntPtr = XOpenDisplay(IntPtr.Zero)
+
     <DllImport("libX11.so.6")> Private Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
     End Function
     <DllImport("libX11.so.6")> Private Function XKeysymToKeycode(ByVal display As IntPtr, ByVal keysym As IntPtr) As Integer
@@ -165,12 +168,32 @@ Module Drive
 
     ''' <summary>Clicks the middle of this part of a control with the mouse (XTest), as a user does.</summary>
     Public Sub ClickAt(ByVal target As Control, ByVal area As Rectangle)
-        Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
         Dim spot As Point = target.PointToScreen(New Point(area.X + area.Width \ 2, area.Y + area.Height \ 2))
         XTestFakeMotionEvent(display, -1, spot.X, spot.Y, IntPtr.Zero)
         XTestFakeButtonEvent(display, 1, True, IntPtr.Zero)
         XTestFakeButtonEvent(display, 1, False, IntPtr.Zero)
         XFlush(display)
+        Pump()
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the middle of a tool strip's text box, which must be the control under the mouse there and
+    ''' wide enough to see, and types text over what it holds with key presses, as a user does.
+    ''' </summary>
+    Public Sub TypeInto(ByVal box As ToolStripTextBox, ByVal text As String)
+        Dim middle As New Point(box.Bounds.X + box.Bounds.Width \ 2, box.Bounds.Y + box.Bounds.Height \ 2)
+        Assert.That(box.Owner.GetChildAtPoint(middle), Iz.SameAs(box.Control), "the box under the click")
+        Assert.That(box.Control.Width, Iz.GreaterThanOrEqualTo(100), "the width of the box")
+        ClickAt(box.Owner, box.Bounds)
+        Dim window As Form = box.Owner.FindForm.MdiParent
+        Press(window, &HFF57)
+        Press(window, &HFFE1, &HFF50)
+        Press(window, &HFFFF)
+        For Each c As Char In text
+            If Char.IsUpper(c) Or "&_:?".Contains(c) Then Press(window, &HFFE1, AscW(c)) Else Press(window, AscW(c))
+        Next
+        WaitFor(Function() box.Text = text, "the typed text")
+        ' A user's pause: IeForm's SmartClient decides every 300 ms what Enter in the address box does.
         Pump()
     End Sub
 
@@ -181,7 +204,6 @@ Module Drive
 
     ''' <summary>Presses these X keys together in the window, as a user does.</summary>
     Public Sub Press(ByVal window As Form, ByVal ParamArray keysyms() As Integer)
-        Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
         XSetInputFocus(display, window.Handle, 2, IntPtr.Zero)
         Dim keys() As Integer = keysyms.Select(Function(k) XKeysymToKeycode(display, New IntPtr(k))).ToArray
         For Each down As Boolean In {True, False}

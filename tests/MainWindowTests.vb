@@ -103,11 +103,10 @@ Public Class MainWindowTests
         Dim main As Form1 = Start(Page("a", "Page A"))
         Dim tab As FireForm.FireForm = CType(main.ActiveMdiChild, FireForm.FireForm)
         Shows(tab, "Page A")
-        tab.url.Focus()
-        tab.url.Text = Page("d", "Page D")
+        TypeInto(tab.url, Page("d", "Page D"))
         Press(main, &HFF0D)
         Shows(tab, "Page D")
-        tab.url.Text = Page("blocked", "Blocked")
+        TypeInto(tab.url, Page("blocked", "Blocked"))
         Press(main, &HFF0D)
         WaitFor(Function() tab.browser.DocumentText = Global_Browser.My.Resources.BlcKtext, "the block text")
         tab.BookmarksDropDownButton.DropDownItems(0).PerformClick()
@@ -116,8 +115,7 @@ Public Class MainWindowTests
         Shows(tab, "Page C")
         tab.ToolStripButton1.PerformClick()
         Shows(tab, "Page B")
-        tab.searcher.Focus()
-        tab.searcher.Text = "a b"
+        TypeInto(tab.searcher, "a b")
         Press(main, &HFF0D)
         WaitFor(Function() tab.browser.Url.AbsoluteUri.StartsWith("http://www.google.com/search?q=a%20b&"), "the search")
     End Sub
