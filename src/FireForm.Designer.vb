@@ -26,6 +26,7 @@ Namespace FireForm
             Me.url = New System.Windows.Forms.ToolStripTextBox
             Me.BookmarksDropDownButton = New System.Windows.Forms.ToolStripDropDownButton
             Me.searcher = New System.Windows.Forms.ToolStripTextBox
+            Me.ToolStripButton4 = New System.Windows.Forms.ToolStripButton
             Me.ToolStrip2 = New System.Windows.Forms.ToolStrip
             Me.browser = New System.Windows.Forms.WebBrowser
             Me.ToolStrip1.SuspendLayout()
@@ -33,7 +34,7 @@ Namespace FireForm
             '
             'ToolStrip1
             '
-            Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripButton3, Me.url, Me.BookmarksDropDownButton, Me.searcher})
+            Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripButton3, Me.url, Me.BookmarksDropDownButton, Me.searcher, Me.ToolStripButton4})
             Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
             Me.ToolStrip1.Name = "ToolStrip1"
             Me.ToolStrip1.Size = New System.Drawing.Size(627, 25)
@@ -73,6 +74,12 @@ Namespace FireForm
             Me.searcher.Name = "searcher"
             Me.searcher.Size = New System.Drawing.Size(120, 25)
             '
+            'ToolStripButton4
+            '
+            Me.ToolStripButton4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+            Me.ToolStripButton4.Name = "ToolStripButton4"
+            Me.ToolStripButton4.Text = "Settings"
+            '
             'ToolStrip2
             '
             Me.ToolStrip2.Location = New System.Drawing.Point(0, 25)
@@ -111,6 +118,7 @@ Namespace FireForm
         Friend WithEvents url As System.Windows.Forms.ToolStripTextBox
         Friend WithEvents BookmarksDropDownButton As System.Windows.Forms.ToolStripDropDownButton
         Friend WithEvents searcher As System.Windows.Forms.ToolStripTextBox
+        Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
         Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
         Friend WithEvents browser As System.Windows.Forms.WebBrowser
     End Class

@@ -2,9 +2,10 @@ Option Compare Text
 Namespace FireForm
     ''' <summary>
     ''' The tab of the "fire" engine: one WebBrowser page with an address box, back, forward and
-    ''' refresh, a bookmarks drop-down, a favourites bar and a search box. Form1 hands over the first
-    ''' page in urltogo, the saved lists in bookmarks, blcSite and favStrip, and the search engine in
-    ''' search_engine before Show. A blank tab gets none of them, and what is Nothing is skipped.
+    ''' refresh, a bookmarks drop-down, a favourites bar, a search box and a Settings button. Form1
+    ''' hands over the first page in urltogo, the saved lists in bookmarks, blcSite and favStrip, and
+    ''' the search engine in search_engine before Show. A blank tab gets none of them, and what is
+    ''' Nothing is skipped.
     ''' </summary>
     Public Class FireForm
         Public urltogo As String
@@ -36,7 +37,18 @@ Namespace FireForm
         Private Sub browser_Navigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles browser.Navigated
             url.Text = browser.Url.ToString
             Text = browser.DocumentTitle
+            ' Any page reached, also from a bookmark, a favourite or back and forward, is checked.
+            If blocked(browser.Url.ToString) Then
+                browser.DocumentText = My.Resources.BlcKtext
+            End If
         End Sub
+
+        ''' <summary>
+        ''' Whether the address holds an entry of blcSite.
+        ''' </summary>
+        Private Function blocked(ByVal address As String) As Boolean
+            Return blcSite IsNot Nothing AndAlso blcSite.Cast(Of String).Any(Function(s) address.Contains(s))
+        End Function
 
         ''' <summary>
         ''' Enter loads the typed address, or the block text when it holds an entry of blcSite.
@@ -45,15 +57,11 @@ Namespace FireForm
             If e.KeyCode <> Keys.Enter Then
                 Exit Sub
             End If
-            If blcSite IsNot Nothing Then
-                For Each s As String In blcSite
-                    If url.Text.Contains(s) Then
-                        browser.DocumentText = My.Resources.BlcKtext
-                        Exit Sub
-                    End If
-                Next
+            If blocked(url.Text) Then
+                browser.DocumentText = My.Resources.BlcKtext
+            Else
+                browser.Navigate(url.Text)
             End If
-            browser.Navigate(url.Text)
         End Sub
 
         ''' <summary>
@@ -82,6 +90,10 @@ Namespace FireForm
 
         Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
             browser.Refresh()
+        End Sub
+
+        Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
+            Settings.ShowDialog()
         End Sub
 
         Private Sub BookmarksDropDownButton_DropDownItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles BookmarksDropDownButton.DropDownItemClicked

@@ -95,9 +95,9 @@ Public Class MainWindowTests
         Assert.That(TypeOf main.ActiveMdiChild Is FireForm.FireForm And main.MdiChildren.Length = 3)
     End Sub
 
-    <Test> Public Sub FireTabLoadsTypedBookmarkedFavouriteAndSearchedAddressesButNotBlockedOnes()
+    <Test> Public Sub FireTabLoadsTypedFavouriteAndSearchedAddressesBlocksAnyBlockedOneAndOpensSettings()
         Saved.engineName = "fire"
-        Saved.Bookmarks.Add(Page("b", "Page B"))
+        Saved.Bookmarks.Add(Page("blocked", "Blocked"))
         Saved.FavBar.Add(Page("c", "Page C"))
         Saved.BlockedSites.Add("blocked")
         Dim main As Form1 = Start(Page("a", "Page A"))
@@ -109,14 +109,18 @@ Public Class MainWindowTests
         TypeInto(tab.url, Page("blocked", "Blocked"))
         Press(main, &HFF0D)
         WaitFor(Function() tab.browser.DocumentText = Global_Browser.My.Resources.BlcKtext, "the block text")
-        tab.BookmarksDropDownButton.DropDownItems(0).PerformClick()
-        Shows(tab, "Page B")
         ClickAt(tab.ToolStrip2, tab.ToolStrip2.Items(0).Bounds)
         Shows(tab, "Page C")
         tab.ToolStripButton1.PerformClick()
-        Shows(tab, "Page B")
+        Shows(tab, "Page D")
+        tab.BookmarksDropDownButton.DropDownItems(0).PerformClick()
+        Shows(tab, "Blocked")
+        WaitFor(Function() tab.browser.DocumentText = Global_Browser.My.Resources.BlcKtext, "the block text after a bookmark")
         TypeInto(tab.searcher, "a b")
         Press(main, &HFF0D)
         WaitFor(Function() tab.browser.Url.AbsoluteUri.StartsWith("http://www.google.com/search?q=a%20b&"), "the search")
+        Dim opened As Func(Of Boolean) = Answer(Function(f) TypeOf f Is Global_Browser.Settings, Sub(f) f.Close())
+        ClickAt(tab.ToolStrip1, tab.ToolStripButton4.Bounds)
+        WaitFor(opened, "the Settings dialog")
     End Sub
 End Class
