@@ -223,6 +223,8 @@ Public Class IeForm
             Dim response As System.Net.WebResponse = request.GetResponse
             Dim responseStream As System.IO.Stream = response.GetResponseStream()
             Dim userimage As Image = Image.FromStream(responseStream)
+            ' An open response keeps its connection, and a third request to the host would wait.
+            response.Close()
             Return userimage
         Catch ex As Exception
             ' Any failure falls back to the Globe1 resource, whether a relative or empty address,
@@ -242,6 +244,8 @@ Public Class IeForm
             Dim response As System.Net.WebResponse = request.GetResponse
             Dim responseStream As System.IO.Stream = response.GetResponseStream()
             Dim userimage As Image = Image.FromStream(responseStream)
+            ' An open response keeps its connection, and a third request to the host would wait.
+            response.Close()
             Return userimage
         Catch ex As Exception
             Return My.Resources.FILE

@@ -29,6 +29,39 @@ Public Class BrowserTabTests
         Assert.That(tab.state.Image, Iz.Null)
     End Sub
 
+    <Test> Public Sub PagesOfASiteWithAFaviconLoadOneAfterAnother()
+        Dim icon As New IO.MemoryStream
+        Using image As New Bitmap(16, 16)
+            image.Save(icon, Imaging.ImageFormat.Png)
+        End Using
+        Dim site As New Net.HttpListener
+        site.Prefixes.Add("http://127.0.0.2/")
+        site.Start()
+        Dim serve As New Threading.Thread(Sub()
+                                              Try
+                                                  Do
+                                                      Dim asked As Net.HttpListenerContext = site.GetContext()
+                                                      Dim path As String = asked.Request.Url.AbsolutePath
+                                                      Dim body() As Byte = If(path = "/favicon.ico", icon.ToArray, Text.Encoding.UTF8.GetBytes("<html><head><title>" & path & "</title></head></html>"))
+                                                      asked.Response.ContentLength64 = body.Length
+                                                      asked.Response.OutputStream.Write(body, 0, body.Length)
+                                                      asked.Response.Close()
+                                                  Loop
+                                              Catch ex As Exception
+                                              End Try
+                                          End Sub) With {.IsBackground = True}
+        serve.Start()
+        Try
+            Dim tab As IeForm = Open("http://127.0.0.2/one")
+            Dim first As Icon = tab.Icon
+            TypeInto(tab.url, "http://127.0.0.2/two")
+            Press(tab.MdiParent, &HFF0D)
+            WaitFor(Function() tab.Text = "/two" And Not tab.ToolStripButton4.Visible And tab.Icon IsNot first, "the second page")
+        Finally
+            site.Close()
+        End Try
+    End Sub
+
     <Test> Public Sub BackForwardBackListRefreshStopAndHome()
         Dim a As String = Page("a", "Page A")
         Dim tab As IeForm = Open(a)
