@@ -674,6 +674,10 @@ Public Class IeForm
                     ToolStrip2.BackColor = Color.White
                     StatusStrip1.BackColor = Color.White
                 End If
+                ' Mono doesn't repaint a tool strip when its BackColor is set.
+                ToolStrip1.Invalidate()
+                ToolStrip2.Invalidate()
+                StatusStrip1.Invalidate()
             Catch ex As Exception
             End Try
         End If

@@ -10,6 +10,21 @@ Namespace Office2007Renderer
             MyBase.New(New Office2007ColorTable)
             RoundedEdges = True
         End Sub
+
+        ''' <summary>
+        ''' A strip with a colour of its own, such as the page colour that IeForm's Timer1 gives it, is
+        ''' filled with it, as .NET's professional renderer does (Mono's paints its gradient over any
+        ''' colour). Other strips and the drop-down menus keep the Office 2007 look.
+        ''' </summary>
+        Protected Overrides Sub OnRenderToolStripBackground(ByVal e As ToolStripRenderEventArgs)
+            If e.ToolStrip.BackColor = SystemColors.Control OrElse TypeOf e.ToolStrip Is ToolStripDropDown Then
+                MyBase.OnRenderToolStripBackground(e)
+            Else
+                Using fill As New SolidBrush(e.ToolStrip.BackColor)
+                    e.Graphics.FillRectangle(fill, e.AffectedBounds)
+                End Using
+            End If
+        End Sub
     End Class
 
     ''' <summary>

@@ -197,6 +197,16 @@ Module Drive
         Pump()
     End Sub
 
+    ''' <summary>The colour on the screen at this point of a control, as a user sees it.</summary>
+    Public Function ScreenColor(ByVal target As Control, ByVal spot As Point) As Integer
+        Using shot As New Bitmap(1, 1)
+            Using screen As Graphics = Graphics.FromImage(shot)
+                screen.CopyFromScreen(target.PointToScreen(spot), Point.Empty, shot.Size)
+            End Using
+            Return shot.GetPixel(0, 0).ToArgb
+        End Using
+    End Function
+
     ''' <summary>Presses Ctrl and a letter on the X display (XTest), as a user does.</summary>
     Public Sub PressCtrl(ByVal window As Form, ByVal letter As Char)
         Press(window, &HFFE3, AscW(letter))

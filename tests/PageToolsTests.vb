@@ -109,9 +109,11 @@ Public Class PageToolsTests
         Forms.Form1.Show()
         tab = CType(Forms.Form1.ActiveMdiChild, IeForm)
         Shows(tab, "Red")
-        WaitFor(Function() tab.ToolStrip1.BackColor.ToArgb = Color.Red.ToArgb And Forms.Form1.MdiTabStrip2.BackColor.ToArgb = Color.Red.ToArgb, "the page colour")
+        Dim empty As New Point(tab.ToolStrip1.Width - 10, 10)
+        WaitFor(Function() ScreenColor(tab.ToolStrip1, empty) = Color.Red.ToArgb And Forms.Form1.MdiTabStrip2.BackColor.ToArgb = Color.Red.ToArgb, "the page colour")
         Forms.Form1.OpenNewTabToolStripMenuItem.PerformClick()
-        WaitFor(Function() tab.ToolStrip1.BackColor = Color.White, "white with two tabs")
+        tab = CType(Forms.Form1.ActiveMdiChild, IeForm)
+        WaitFor(Function() ScreenColor(tab.ToolStrip1, empty) = Color.White.ToArgb, "white with two tabs")
     End Sub
 
     <Test> Public Sub MusicAndVideoFilesAreHandedToTheirPlayers()
