@@ -1,10 +1,10 @@
 ''' <summary>
-''' Plays the video file that Media > Open Video hands over in url, once the form is shown.
+''' Plays the video file that Media > Open Video hands over in url, also while the form is open.
 ''' </summary>
 Public Class VideoPlayer
-    Public url As String
-
-    Private Sub VideoPlayer_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        Player.URL = url
-    End Sub
+    Public WriteOnly Property url() As String
+        Set(ByVal value As String)
+            Player.URL = value
+        End Set
+    End Property
 End Class

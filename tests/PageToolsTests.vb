@@ -125,16 +125,16 @@ Public Class PageToolsTests
         Next
         Assert.That(Application.OpenForms.OfType(Of MsnMusicPlayer).Any Or Application.OpenForms.OfType(Of VideoPlayer).Any, Iz.False)
         Dim chosen As Func(Of Boolean)
-        For Each kind As String In {"song.mp3", "film.wmv"}
+        For Each kind As String In {"song.mp3", "film.wmv", "tune.mp3", "clip.wmv"}
             Dim file As String = Path.Combine(Folder, kind)
             IO.File.WriteAllText(file, "")
             chosen = ChooseFile(file)
-            If kind = "song.mp3" Then tab.OpenMusicToolStripMenuItem.PerformClick() Else tab.OpenVideoToolStripMenuItem.PerformClick()
+            If kind.EndsWith("mp3") Then tab.OpenMusicToolStripMenuItem.PerformClick() Else tab.OpenVideoToolStripMenuItem.PerformClick()
             Assert.That(chosen())
+            Pump()
         Next
-        Pump()
-        Assert.That(Forms.MsnMusicPlayer.Player.Text, Iz.EqualTo("Playing: song.mp3"))
-        Assert.That(Forms.VideoPlayer.Player.Text, Iz.EqualTo("Playing: film.wmv"))
+        Assert.That(Forms.MsnMusicPlayer.Player.Text, Iz.EqualTo("Playing: tune.mp3"))
+        Assert.That(Forms.VideoPlayer.Player.Text, Iz.EqualTo("Playing: clip.wmv"))
     End Sub
 
     <Test> Public Sub AboutShowsTheNameAndVersion()
