@@ -663,6 +663,7 @@ Public Class IeForm
         ' ignored.
         If Me.IsMdiChild Then
             Try
+                Dim shown As Color = ToolStrip1.BackColor
                 If Form1.MdiTabStrip2.Tabs.VisibleCount = 1 Then
                     Form1.MdiTabStrip2.BackColor = browser.Document.BackColor
                     ToolStrip1.BackColor = browser.Document.BackColor
@@ -674,10 +675,13 @@ Public Class IeForm
                     ToolStrip2.BackColor = Color.White
                     StatusStrip1.BackColor = Color.White
                 End If
-                ' Mono doesn't repaint a tool strip when its BackColor is set.
-                ToolStrip1.Invalidate()
-                ToolStrip2.Invalidate()
-                StatusStrip1.Invalidate()
+                ' Mono doesn't repaint a tool strip when its BackColor is set. The three strips change
+                ' together, so they are repainted when ToolStrip1's colour has changed.
+                If ToolStrip1.BackColor <> shown Then
+                    ToolStrip1.Invalidate()
+                    ToolStrip2.Invalidate()
+                    StatusStrip1.Invalidate()
+                End If
             Catch ex As Exception
             End Try
         End If
