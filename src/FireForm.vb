@@ -4,8 +4,8 @@ Namespace FireForm
     ''' The tab of the "fire" engine: one WebBrowser page with an address box, back, forward and
     ''' refresh, a bookmarks drop-down, a favourites bar, a search box and a Settings button. Form1
     ''' hands over the first page in urltogo, the saved lists in bookmarks, blcSite and favStrip, and
-    ''' the search engine in search_engine before Show. A blank tab gets none of them, and what is
-    ''' Nothing is skipped.
+    ''' the search engine in search_engine before Show. A blank tab gets all but urltogo, and what
+    ''' is Nothing is skipped.
     ''' </summary>
     Public Class FireForm
         Public urltogo As String

@@ -109,8 +109,8 @@ Public Class Form1
                     Dim frm As New FireForm.FireForm
                     frm.MdiParent = Me
                     frm.urltogo = item
-                    ' Only tabs opened here get bookmarks, blocked sites, favourites bar and
-                    ' search engine from settings; open_tab sets none of these.
+                    ' Each tab, here and in open_tab, gets bookmarks, blocked sites, favourites
+                    ' bar and search engine from settings.
                     frm.bookmarks = My.Settings.Bookmarks
                     frm.blcSite = My.Settings.BlockedSites
                     frm.favStrip = My.Settings.FavBar
@@ -150,6 +150,10 @@ Public Class Form1
 
             Dim frm1 As New FireForm.FireForm
             frm1.MdiParent = Me
+            frm1.bookmarks = My.Settings.Bookmarks
+            frm1.blcSite = My.Settings.BlockedSites
+            frm1.favStrip = My.Settings.FavBar
+            frm1.search_engine = My.Settings.searchEngine
 
             frm1.Show()
 
@@ -199,7 +203,7 @@ Public Class Form1
     End Sub
 
     Private Sub CloseActiveTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseActiveTabToolStripMenuItem.Click
-        Me.MdiTabStrip2.ActiveTab.Form.Close()
+        If Me.MdiTabStrip2.ActiveTab IsNot Nothing Then Me.MdiTabStrip2.ActiveTab.Form.Close()
     End Sub
 
     Private Sub OpenNewTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenNewTabToolStripMenuItem.Click

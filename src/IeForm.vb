@@ -180,7 +180,7 @@ Public Class IeForm
     Private Sub url_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles url.KeyDown, searcher.KeyDown
         ' Mono's ToolStrip keeps Enter from reaching the form's AcceptButton (go or sera), so the
         ' boxes press it themselves.
-        ' Enter in the search box searches whatever SmartClient has made the AcceptButton.
+        ' Enter in the search box presses sera, its AcceptButton.
         If e.KeyCode = Keys.Enter AndAlso sender Is searcher Then
             sera.PerformClick()
         ElseIf e.KeyCode = Keys.Enter AndAlso AcceptButton IsNot Nothing Then
@@ -326,7 +326,7 @@ Public Class IeForm
         browser.Navigate(My.Settings.home(0))
     End Sub
     Private Sub browser_NewWindow(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles browser.NewWindow
-        If My.Settings.NewWindowInTabOpen = True Then
+        If My.Settings.NewWindowInTabOpen = False Then
             Dim link As HtmlElement = browser.Document.ActiveElement
             Dim linkurl As String = link.GetAttribute("href")
             If linkurl = "" Then
@@ -340,8 +340,10 @@ Public Class IeForm
             mfn.MdiParent = Form1
             mfn.urltoGo = linkurl
             mfn.Show()
+            ' Opened in a tab, the page's new window doesn't open in a window of its own as well.
+            Exit Sub
         End If
-        If My.Settings.NewWindowInWindow = True Then
+        If My.Settings.NewWindowInWindow = False Then
             Dim link As HtmlElement = browser.Document.ActiveElement
             Dim linkurl As String = link.GetAttribute("href")
             If linkurl = "" Then
@@ -374,7 +376,6 @@ Public Class IeForm
     End Sub
     Private Sub ToolStripSplitButton1_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.ButtonClick
         If searcher.Text.Length <> 0 Then
-            Me.searchSelector(searcher.Text, My.Settings.searchEngine)
             If searcher.Text = My.Settings.searchEngine Then
             Else
                 Me.searchSelector(searcher.Text, My.Settings.searchEngine)
@@ -713,15 +714,16 @@ Public Class IeForm
         End If
         Try
             ' When the loaded address equals the typed one, go hides, refresh shows and Enter is
-            ' released. When they differ, go shows and Enter navigates. The = test is
-            ' case-insensitive under Option Compare Text, and a Nothing Url throws and is ignored.
+            ' released. When they differ, go shows and Enter navigates. While the search box has
+            ' focus, Enter stays with sera. The = test is case-insensitive under Option Compare
+            ' Text, and a Nothing Url throws and is ignored.
             If browser.Url.ToString = url.Text Then
                 ToolStripButton6.Visible = False
-                Me.AcceptButton = Nothing
+                If Not searcher.Focused Then Me.AcceptButton = Nothing
                 ToolStripButton5.Visible = True
             Else
                 ToolStripButton6.Visible = True
-                Me.AcceptButton = go
+                If Not searcher.Focused Then Me.AcceptButton = go
             End If
         Catch ex As Exception
         End Try
@@ -790,21 +792,26 @@ Public Class IeForm
     End Sub
 
     Private Sub ToolStrip2_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ToolStrip2.DragEnter
-        ToolStrip2.Items.Add(e.ToString, FaviRRES(e.ToString))
-        dragsitru = e.ToString
+        ' The dragged link arrives as text; Copy lets it be dropped.
+        e.Effect = DragDropEffects.Copy
+        ToolStrip2.Items.Add(e.Data.GetData(DataFormats.Text), FaviRRES(e.Data.GetData(DataFormats.Text)))
+        dragsitru = e.Data.GetData(DataFormats.Text)
     End Sub
 
     Private Sub ToolStrip2_DragLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip2.DragLeave
         For Each uqy As ToolStripItem In ToolStrip2.Items
             If uqy.Text = dragsitru Then
                 ToolStrip2.Items.Remove(uqy)
+                Exit For
             End If
         Next
     End Sub
 
     Private Sub ToolStrip2_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ToolStrip2.DragDrop
-        ToolStrip2.Items.Add(e.ToString, FaviRRES(e.ToString))
-        My.Settings.FavBar.Add(e.ToString)
+        ' The item DragEnter added for the drag gives way to the dropped one.
+        ToolStrip2_DragLeave(sender, e)
+        ToolStrip2.Items.Add(e.Data.GetData(DataFormats.Text), FaviRRES(e.Data.GetData(DataFormats.Text)))
+        My.Settings.FavBar.Add(e.Data.GetData(DataFormats.Text))
         My.Settings.Save()
     End Sub
 

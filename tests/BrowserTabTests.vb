@@ -149,6 +149,16 @@ Public Class BrowserTabTests
         Shows(tab, "Page B")
         ClickAt(tab.ToolStrip2, favourite.Bounds)
         Shows(tab, "Page A")
+        Dim dragged As String = Page("c", "Page C")
+        Dim link As New DragEventArgs(New DataObject(DataFormats.Text, dragged), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
+        Dim bar As IDropTarget = tab.ToolStrip2
+        bar.OnDragEnter(link)
+        Assert.That(link.Effect = DragDropEffects.Copy And tab.ToolStrip2.Items.Cast(Of ToolStripItem).Last.Text = dragged, "the link dragged over the bar")
+        bar.OnDragLeave(EventArgs.Empty)
+        bar.OnDragEnter(link)
+        bar.OnDragDrop(link)
+        Assert.That(Saved.FavBar.Cast(Of String), Iz.EqualTo({favourite.Text, dragged}))
+        Assert.That(tab.ToolStrip2.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text).Where(Function(t) t = dragged).Count, Iz.EqualTo(1), "the dropped link")
         Dim opened As Func(Of Boolean) = Answer(Function(f) TypeOf f Is navbaropt, Sub(f)
                                                                                       CType(f, navbaropt).CheckBox1.Checked = True
                                                                                       f.Close()

@@ -83,6 +83,7 @@ Public Class MainWindowTests
     <Test> Public Sub FireEngineOpensFireTabsHandedTheSettings()
         Saved.engineName = "fire"
         Saved.Bookmarks.Add("bookmark")
+        Saved.BlockedSites.Add("blocked")
         Dim main As Form1 = Start(Page("a", "Page A"), Page("b", "Page B"))
         Dim tabs As FireForm.FireForm() = main.MdiChildren.Cast(Of FireForm.FireForm).ToArray
         Assert.That(tabs.Select(Function(f) f.urltogo), Iz.EquivalentTo(Saved.home))
@@ -93,6 +94,11 @@ Public Class MainWindowTests
         WaitFor(Function() tabs.All(Function(f) f.Text.StartsWith("Page ")), "the titles")
         main.OpenNewTabToolStripMenuItem.PerformClick()
         Assert.That(TypeOf main.ActiveMdiChild Is FireForm.FireForm And main.MdiChildren.Length = 3)
+        Dim blank As FireForm.FireForm = CType(main.ActiveMdiChild, FireForm.FireForm)
+        Assert.That(blank.BookmarksDropDownButton.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text), Iz.EqualTo({"bookmark"}))
+        TypeInto(blank.url, Page("blocked", "Blocked"))
+        Press(main, &HFF0D)
+        WaitFor(Function() blank.browser.DocumentText = Global_Browser.My.Resources.BlcKtext, "the block text in a new tab")
     End Sub
 
     <Test> Public Sub FireTabLoadsTypedFavouriteAndSearchedAddressesBlocksAnyBlockedOneAndOpensSettings()

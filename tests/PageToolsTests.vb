@@ -103,7 +103,7 @@ Public Class PageToolsTests
         tab.SettingsToolStripMenuItem.PerformClick()
         Assert.That(applied())
         Assert.That(Saved.home.Cast(Of String), Iz.EqualTo({coloured}))
-        Assert.That(Saved.SmartColor And Saved.NewWindowInTabOpen And Saved.NewWindowInWindow)
+        Assert.That(Saved.SmartColor And Not Saved.NewWindowInTabOpen And Not Saved.NewWindowInWindow)
         Forms.Form1.Close()
         Saved.Reload()
         Forms.Form1.Show()
@@ -199,15 +199,19 @@ Public Class PageToolsTests
         Dim target As String = Page("c", "Page C")
         Dim tab As IeForm = Open(Page("link", "Link", "href=""" & target & """"))
         Dim request As New System.ComponentModel.CancelEventArgs
-        GetType(WebBrowser).GetMethod("OnNewWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tab.browser, New Object() {request})
-        Assert.That(request.Cancel And Forms.Form1.MdiChildren.Length = 2)
+        Dim opens = Sub() GetType(WebBrowser).GetMethod("OnNewWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tab.browser, New Object() {request})
+        Dim windows = Function() Application.OpenForms.OfType(Of IeForm).Where(Function(f) Not f.IsMdiChild).ToArray
+        opens()
+        Assert.That(request.Cancel And Forms.Form1.MdiChildren.Length = 2 And windows().Length = 0)
         Shows(Forms.Form1.ActiveMdiChild, "Page C")
-        Saved.NewWindowInTabOpen = True
-        Saved.NewWindowInWindow = False
-        GetType(WebBrowser).GetMethod("OnNewWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tab.browser, New Object() {request})
-        Dim window As IeForm = Application.OpenForms.OfType(Of IeForm).Single(Function(f) Not f.IsMdiChild)
-        Shows(window, "Page C")
+        Saved.NewWindowInTabOpen = False
+        Saved.NewWindowInWindow = True
+        opens()
+        Shows(windows().Single, "Page C")
         Assert.That(Forms.Form1.MdiChildren.Length, Iz.EqualTo(2))
+        Saved.NewWindowInTabOpen = True
+        opens()
+        Assert.That(Forms.Form1.MdiChildren.Length = 3 And windows().Length = 1, "a tab alone with both set")
     End Sub
 
     <Test> Public Sub StripsAndMenusAreDrawnInTheOffice2007Look()

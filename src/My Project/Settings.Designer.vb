@@ -170,7 +170,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property NewWindowInTabOpen() As Global.System.Boolean
             Get
                 Return CType(Me("NewWindowInTabOpen"),Global.System.Boolean)
@@ -182,7 +182,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property NewWindowInWindow() As Global.System.Boolean
             Get
                 Return CType(Me("NewWindowInWindow"),Global.System.Boolean)
