@@ -794,8 +794,8 @@ Public Class IeForm
     Private Sub ToolStrip2_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ToolStrip2.DragEnter
         ' The dragged link arrives as text; Copy lets it be dropped.
         e.Effect = DragDropEffects.Copy
-        ToolStrip2.Items.Add(e.Data.GetData(DataFormats.Text), FaviRRES(e.Data.GetData(DataFormats.Text)))
         dragsitru = e.Data.GetData(DataFormats.Text)
+        ToolStrip2.Items.Add(dragsitru, FaviRRES(dragsitru))
     End Sub
 
     Private Sub ToolStrip2_DragLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip2.DragLeave
@@ -808,10 +808,11 @@ Public Class IeForm
     End Sub
 
     Private Sub ToolStrip2_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ToolStrip2.DragDrop
-        ' The item DragEnter added for the drag gives way to the dropped one.
+        ' The item DragEnter added for the drag, whose link dragsitru holds, gives way to the
+        ' dropped one.
         ToolStrip2_DragLeave(sender, e)
-        ToolStrip2.Items.Add(e.Data.GetData(DataFormats.Text), FaviRRES(e.Data.GetData(DataFormats.Text)))
-        My.Settings.FavBar.Add(e.Data.GetData(DataFormats.Text))
+        ToolStrip2.Items.Add(dragsitru, FaviRRES(dragsitru))
+        My.Settings.FavBar.Add(dragsitru)
         My.Settings.Save()
     End Sub
 

@@ -158,7 +158,7 @@ Public Class BrowserTabTests
         bar.OnDragEnter(link)
         bar.OnDragDrop(link)
         Assert.That(Saved.FavBar.Cast(Of String), Iz.EqualTo({favourite.Text, dragged}))
-        Assert.That(tab.ToolStrip2.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text).Where(Function(t) t = dragged).Count, Iz.EqualTo(1), "the dropped link")
+        Assert.That(tab.ToolStrip2.Items.Cast(Of ToolStripItem).Count(Function(i) i.Text = dragged), Iz.EqualTo(1), "the dropped link")
         Dim opened As Func(Of Boolean) = Answer(Function(f) TypeOf f Is navbaropt, Sub(f)
                                                                                       CType(f, navbaropt).CheckBox1.Checked = True
                                                                                       f.Close()
