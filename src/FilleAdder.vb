@@ -11,7 +11,7 @@ Public Class FilleAdder
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' The entry is saved right away so it persists, then AutoFillEditor.reloda is called so
         ' its list shows the new entry.
-        My.Settings.AutoFill.Add(TextBox1.Text.ToString)
+        My.Settings.AutoFill.Add(TextBox1.Text)
         My.Settings.Save()
         AutoFillEditor.reloda()
         TextBox1.Text = ""

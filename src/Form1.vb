@@ -13,7 +13,7 @@ Public Class Form1
     ''' no address was passed, and VB's string "=" treats that as equal to "", so tab_on_load falls
     ''' back to the home pages.
     ''' </summary>
-    Private funkiz As String
+    Private commandUrl As String
     Private WithEvents Glass As New rtaGlassEffect
     ''' <summary>
     ''' Read by Timer1 as the taskbar progress value and maximum. They are shown only while a single
@@ -31,13 +31,13 @@ Public Class Form1
         ContextMenuStrip1.Items.Clear()
         ContextMenuStrip1.Items.AddRange(New ToolStripItem() {CloseActiveTabToolStripMenuItem, OpenNewTabToolStripMenuItem})
         If Command().Contains("www.") Then
-            command_line(Command().ToString)
+            command_line(Command())
         End If
         If Command().Contains("\") Then
-            command_line(Command().ToString)
+            command_line(Command())
         End If
         If Command().Contains("/") Then
-            command_line(Command().ToString)
+            command_line(Command())
         End If
 
     End Sub
@@ -45,7 +45,7 @@ Public Class Form1
 
     Public Sub command_line(ByVal url As String)
 
-        funkiz = process_command(url)
+        commandUrl = process_command(url)
 
     End Sub
     Public Function process_command(ByVal a As String) As String
@@ -83,7 +83,7 @@ Public Class Form1
         If engine = "ie" Then
             ' A command-line address opens exactly one tab; otherwise each entry in the home list
             ' gets its own tab.
-            If funkiz = "" Then
+            If commandUrl = "" Then
                 For Each item As String In My.Settings.home
                     Dim child As New IeForm
                     child.MdiParent = Me
@@ -92,10 +92,10 @@ Public Class Form1
                 Next
 
             Else
-                Dim ops As New IeForm
-                ops.MdiParent = Me
-                ops.urltoGo = funkiz
-                ops.Show()
+                Dim child As New IeForm
+                child.MdiParent = Me
+                child.urltoGo = commandUrl
+                child.Show()
 
 
             End If
@@ -104,7 +104,7 @@ Public Class Form1
         End If
         If engine = "fire" Then
 
-            If funkiz = "" Then
+            If commandUrl = "" Then
                 For Each item As String In My.Settings.home
                     Dim frm As New FireForm.FireForm
                     frm.MdiParent = Me
@@ -121,7 +121,7 @@ Public Class Form1
             Else
                 Dim frm As New FireForm.FireForm
                 frm.MdiParent = Me
-                frm.urltogo = funkiz
+                frm.urltogo = commandUrl
                 frm.bookmarks = My.Settings.Bookmarks
                 frm.blcSite = My.Settings.BlockedSites
                 frm.favStrip = My.Settings.FavBar
@@ -182,7 +182,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Try
-            Me.Text = "Global Browser" & " - " & Me.MdiTabStrip2.ActiveTab.Form.Text
+            Me.Text = "Global Browser - " & Me.MdiTabStrip2.ActiveTab.Form.Text
             Me.Icon = Me.MdiTabStrip2.ActiveTab.Form.Icon
         Catch ex As Exception
             Exit Sub
