@@ -6,7 +6,7 @@ Imports System.Net
 ''' <summary>
 ''' Hosts one WebBrowser control as a browser page, which other code opens as an MDI child of Form1
 ''' after setting urltoGo. Load fills the bookmark menu and favourites bar from saved settings, then
-''' dd starts the first navigation. After that, the Navigating, Navigated, ProgressChanged and
+''' loadUrlToGo starts the first navigation. After that, the Navigating, Navigated, ProgressChanged and
 ''' DocumentCompleted events keep the address box, title, back list, status text, progress and site
 ''' icons in step with the page. The settings collections Bookmarks, FavBar, BlockedSites and
 ''' AutoFill, and the searchEngine value, are shared with other forms and saved right after each
@@ -16,12 +16,12 @@ Imports System.Net
 ''' </summary>
 Public Class IeForm
     ''' <summary>
-    ''' Load reads this once and passes it to dd, so a caller must assign it before Show for it to
+    ''' Load reads this once and passes it to loadUrlToGo, so a caller must assign it before Show for it to
     ''' be the first page loaded.
     ''' </summary>
     Public urltoGo As String
     Dim tempCliptext As String
-    Dim dragsitru As String
+    Dim draggedLink As String
     Private Sub IeForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Icon = My.Resources.Globe
         ' Mono's ToolStripTextBox sizes itself from its text and leaves its hosted box 1 px wide when
@@ -33,17 +33,17 @@ Public Class IeForm
         ' entries are added as text-only items, so the menus still list every saved address.
         If My.Computer.Network.IsAvailable Then
             For Each bm As String In My.Settings.Bookmarks
-                ' Each FaviRRES call makes a blocking web request, so form load time grows with
+                ' Each faviconOrFile call makes a blocking web request, so form load time grows with
                 ' the number of saved bookmarks and favourites and with how fast their servers
                 ' answer.
-                BookmarksDropDownButton.DropDownItems.Add(bm, FaviRRES(bm))
+                BookmarksDropDownButton.DropDownItems.Add(bm, faviconOrFile(bm))
             Next
 
             For Each fav As String In My.Settings.FavBar
-                ToolStrip2.Items.Add(fav, FaviRRES(fav))
+                ToolStrip2.Items.Add(fav, faviconOrFile(fav))
             Next
 
-            GoogleToolStripMenuItem.Image = FaviRRES("http://www.google.com")
+            GoogleToolStripMenuItem.Image = faviconOrFile("http://www.google.com")
             ' Reuses the same Image object, so the icon is fetched once for both the search menu
             ' and the status-bar tasks menu.
             GoogleToolStripMenuItem1.Image = GoogleToolStripMenuItem.Image
@@ -58,7 +58,7 @@ Public Class IeForm
         End If
         ' Runs only after the menus are filled, so the first page starts loading after all
         ' bookmark and favourites icons have been fetched.
-        dd()
+        loadUrlToGo()
         ' ToolStripManager.Renderer is shared by every tool strip in the application that uses
         ' ManagerRenderMode, not just this form's. ContextMenuStrip1 is set to Professional mode
         ' in the designer, so it does not pick up the shared renderer and needs its own instance.
@@ -69,7 +69,7 @@ Public Class IeForm
     ''' Copies urltoGo into the address box without waiting for the page. Navigated later overwrites
     ''' url.Text with the address actually reached, such as after a redirect.
     ''' </summary>
-    Sub dd()
+    Sub loadUrlToGo()
         browser.Navigate(urltoGo)
         url.Text = urltoGo
     End Sub
@@ -133,7 +133,7 @@ Public Class IeForm
         ' Every navigation appends an entry to the back drop-down, with its own blocking favicon
         ' fetch. Entries are never removed here, so revisiting a page adds a duplicate and the
         ' list grows for the life of the tab.
-        ToolStripSplitButton3.DropDownItems.Add(browser.Url.ToString, FaviRRES(browser.Url.ToString))
+        ToolStripSplitButton3.DropDownItems.Add(browser.Url.ToString, faviconOrFile(browser.Url.ToString))
         ' The back button follows the control's own history, not the drop-down, which can still
         ' hold entries while CanGoBack is False.
         If browser.CanGoBack = False Then
@@ -187,14 +187,14 @@ Public Class IeForm
             AcceptButton.PerformClick()
         End If
     End Sub
-    Private Sub ToolStripTextBox2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles searcher.GotFocus
+    Private Sub searcher_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles searcher.GotFocus
         ' The search box shows the engine name as idle text, so entering the box clears it and
         ' makes Enter click the hidden sera button.
         Me.AcceptButton = sera
         searcher.Text = ""
     End Sub
 
-    Private Sub ToolStripTextBox2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles searcher.LostFocus
+    Private Sub searcher_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles searcher.LostFocus
         Me.AcceptButton = Nothing
         ' Leaving the box restores the engine name and discards any query that was typed but not
         ' searched. Under Mono a click on a tool strip item, such as the search button, first moves
@@ -236,7 +236,7 @@ Public Class IeForm
     ''' Does the same lookup as favicon but falls back to the FILE resource. It supplies the icons
     ''' for menu and bar items, while favicon feeds the window icon and icona.
     ''' </summary>
-    Function FaviRRES(ByVal u As String) As Image
+    Function faviconOrFile(ByVal u As String) As Image
         Try
             Dim urlfavi As New Uri(u)
             Dim imageurl As String = "http://" + urlfavi.Host + "/favicon.ico"
@@ -334,12 +334,12 @@ Public Class IeForm
             End If
         Else
             e.Cancel = True
-            Dim mfn As New IeForm
+            Dim newTab As New IeForm
             Dim link As HtmlElement = browser.Document.ActiveElement
             Dim linkurl As String = link.GetAttribute("href")
-            mfn.MdiParent = Form1
-            mfn.urltoGo = linkurl
-            mfn.Show()
+            newTab.MdiParent = Form1
+            newTab.urltoGo = linkurl
+            newTab.Show()
             ' Opened in a tab, the page's new window doesn't open in a window of its own as well.
             Exit Sub
         End If
@@ -353,9 +353,9 @@ Public Class IeForm
             e.Cancel = True
             Dim link As HtmlElement = browser.Document.ActiveElement
             Dim linkurl As String = link.GetAttribute("href")
-            Dim mfn As New IeForm()
-            mfn.urltoGo = linkurl
-            mfn.Show()
+            Dim newWindow As New IeForm()
+            newWindow.urltoGo = linkurl
+            newWindow.Show()
         End If
     End Sub
     Private Sub GoogleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoogleToolStripMenuItem.Click
@@ -425,10 +425,10 @@ Public Class IeForm
         openfile.Filter = "Video Files|*.wmv;*.flv;*.mpg;*.vob|All Files|*.*"
 
         If openfile.ShowDialog = DialogResult.OK Then
-            playvide(openfile.FileName)
+            playVideo(openfile.FileName)
         End If
     End Sub
-    Sub playvide(ByVal video As String)
+    Sub playVideo(ByVal video As String)
         ' Any exception from showing the video player is swallowed, so a failure shows nothing to
         ' the user.
         Try
@@ -480,7 +480,7 @@ Public Class IeForm
                 Dim bm As String = InputBox("Location of WebSite", "Add Custom Bookmark", "http://")
                 If bm <> "" Then
                     My.Settings.Bookmarks.Add(bm)
-                    BookmarksDropDownButton.DropDownItems.Add(bm, FaviRRES(bm))
+                    BookmarksDropDownButton.DropDownItems.Add(bm, faviconOrFile(bm))
                     My.Settings.Save()
                     My.Settings.Reload()
                 End If
@@ -596,7 +596,7 @@ Public Class IeForm
         ' Uses the address box text, which differs from the loaded page when the user has typed an
         ' address without going to it.
         My.Settings.Bookmarks.Add(url.Text)
-        BookmarksDropDownButton.DropDownItems.Add(url.Text, FaviRRES(url.Text))
+        BookmarksDropDownButton.DropDownItems.Add(url.Text, faviconOrFile(url.Text))
         My.Settings.Save()
     End Sub
 
@@ -751,15 +751,15 @@ Public Class IeForm
         Select Case e.ClickedItem.Name
             Case "ToolStripButton2"
                 My.Settings.FavBar.Add(browser.Url.ToString)
-                ToolStrip2.Items.Add(browser.Url.ToString, FaviRRES(browser.Url.ToString))
+                ToolStrip2.Items.Add(browser.Url.ToString, faviconOrFile(browser.Url.ToString))
                 My.Settings.Save()
             Case Else
                 Try
                     If My.Settings.OpenFavBarItemInNewFuckngTab = True Then
-                        Dim mfn As New IeForm
-                        mfn.MdiParent = Form1
-                        mfn.urltoGo = e.ClickedItem.Text
-                        mfn.Show()
+                        Dim newTab As New IeForm
+                        newTab.MdiParent = Form1
+                        newTab.urltoGo = e.ClickedItem.Text
+                        newTab.Show()
                     Else
                         browser.Navigate(e.ClickedItem.Text)
                     End If
@@ -794,25 +794,25 @@ Public Class IeForm
     Private Sub ToolStrip2_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ToolStrip2.DragEnter
         ' The dragged link arrives as text; Copy lets it be dropped.
         e.Effect = DragDropEffects.Copy
-        dragsitru = e.Data.GetData(DataFormats.Text)
-        ToolStrip2.Items.Add(dragsitru, FaviRRES(dragsitru))
+        draggedLink = e.Data.GetData(DataFormats.Text)
+        ToolStrip2.Items.Add(draggedLink, faviconOrFile(draggedLink))
     End Sub
 
     Private Sub ToolStrip2_DragLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip2.DragLeave
-        For Each uqy As ToolStripItem In ToolStrip2.Items
-            If uqy.Text = dragsitru Then
-                ToolStrip2.Items.Remove(uqy)
+        For Each item As ToolStripItem In ToolStrip2.Items
+            If item.Text = draggedLink Then
+                ToolStrip2.Items.Remove(item)
                 Exit For
             End If
         Next
     End Sub
 
     Private Sub ToolStrip2_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ToolStrip2.DragDrop
-        ' The item DragEnter added for the drag, whose link dragsitru holds, gives way to the
+        ' The item DragEnter added for the drag, whose link draggedLink holds, gives way to the
         ' dropped one.
         ToolStrip2_DragLeave(sender, e)
-        ToolStrip2.Items.Add(dragsitru, FaviRRES(dragsitru))
-        My.Settings.FavBar.Add(dragsitru)
+        ToolStrip2.Items.Add(draggedLink, faviconOrFile(draggedLink))
+        My.Settings.FavBar.Add(draggedLink)
         My.Settings.Save()
     End Sub
 
