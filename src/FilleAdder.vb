@@ -9,11 +9,11 @@ Public Class FilleAdder
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' The entry is saved right away so it persists, then AutoFillEditor.reloda is called so
+        ' The entry is saved right away so it persists, then AutoFillEditor.reload is called so
         ' its list shows the new entry.
         My.Settings.AutoFill.Add(TextBox1.Text)
         My.Settings.Save()
-        AutoFillEditor.reloda()
+        AutoFillEditor.reload()
         TextBox1.Text = ""
         Me.Close()
     End Sub

@@ -3,14 +3,14 @@ Namespace FireForm
     ''' <summary>
     ''' The tab of the "fire" engine: one WebBrowser page with an address box, back, forward and
     ''' refresh, a bookmarks drop-down, a favourites bar, a search box and a Settings button. Form1
-    ''' hands over the first page in urltogo, the saved lists in bookmarks, blcSite and favStrip, and
+    ''' hands over the first page in urltogo, the saved lists in bookmarks, blockedSites and favStrip, and
     ''' the search engine in search_engine before Show. A blank tab gets all but urltogo, and what
     ''' is Nothing is skipped.
     ''' </summary>
     Public Class FireForm
         Public urltogo As String
         Public bookmarks As System.Collections.Specialized.StringCollection
-        Public blcSite As System.Collections.Specialized.StringCollection
+        Public blockedSites As System.Collections.Specialized.StringCollection
         Public favStrip As System.Collections.Specialized.StringCollection
         Public search_engine As String
 
@@ -39,26 +39,26 @@ Namespace FireForm
             Text = browser.DocumentTitle
             ' Any page reached, also from a bookmark, a favourite or back and forward, is checked.
             If blocked(browser.Url.ToString) Then
-                browser.DocumentText = My.Resources.BlcKtext
+                browser.DocumentText = My.Resources.BlockText
             End If
         End Sub
 
         ''' <summary>
-        ''' Whether the address holds an entry of blcSite.
+        ''' Whether the address holds an entry of blockedSites.
         ''' </summary>
         Private Function blocked(ByVal address As String) As Boolean
-            Return blcSite IsNot Nothing AndAlso blcSite.Cast(Of String).Any(Function(s) address.Contains(s))
+            Return blockedSites IsNot Nothing AndAlso blockedSites.Cast(Of String).Any(Function(s) address.Contains(s))
         End Function
 
         ''' <summary>
-        ''' Enter loads the typed address, or the block text when it holds an entry of blcSite.
+        ''' Enter loads the typed address, or the block text when it holds an entry of blockedSites.
         ''' </summary>
         Private Sub url_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles url.KeyDown
             If e.KeyCode <> Keys.Enter Then
                 Exit Sub
             End If
             If blocked(url.Text) Then
-                browser.DocumentText = My.Resources.BlcKtext
+                browser.DocumentText = My.Resources.BlockText
             Else
                 browser.Navigate(url.Text)
             End If

@@ -112,7 +112,7 @@ Public Class Form1
                     ' Each tab, here and in open_tab, gets bookmarks, blocked sites, favourites
                     ' bar and search engine from settings.
                     frm.bookmarks = My.Settings.Bookmarks
-                    frm.blcSite = My.Settings.BlockedSites
+                    frm.blockedSites = My.Settings.BlockedSites
                     frm.favStrip = My.Settings.FavBar
                     frm.search_engine = My.Settings.searchEngine
 
@@ -123,7 +123,7 @@ Public Class Form1
                 frm.MdiParent = Me
                 frm.urltogo = commandUrl
                 frm.bookmarks = My.Settings.Bookmarks
-                frm.blcSite = My.Settings.BlockedSites
+                frm.blockedSites = My.Settings.BlockedSites
                 frm.favStrip = My.Settings.FavBar
                 frm.search_engine = My.Settings.searchEngine
 
@@ -151,7 +151,7 @@ Public Class Form1
             Dim frm1 As New FireForm.FireForm
             frm1.MdiParent = Me
             frm1.bookmarks = My.Settings.Bookmarks
-            frm1.blcSite = My.Settings.BlockedSites
+            frm1.blockedSites = My.Settings.BlockedSites
             frm1.favStrip = My.Settings.FavBar
             frm1.search_engine = My.Settings.searchEngine
 

@@ -146,7 +146,7 @@ Public Class IeForm
         ' built-in block text.
         For Each sx As String In My.Settings.BlockedSites
             If browser.Url.ToString.Contains(sx) Then
-                browser.DocumentText = My.Resources.BlcKtext
+                browser.DocumentText = My.Resources.BlockText
             End If
         Next
     End Sub
@@ -162,7 +162,7 @@ Public Class IeForm
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         For Each s As String In My.Settings.BlockedSites
             If url.Text = s Then
-                browser.DocumentText = My.Resources.BlcKtext
+                browser.DocumentText = My.Resources.BlockText
                 Exit Sub
             End If
         Next
@@ -263,7 +263,7 @@ Public Class IeForm
     Private Sub go_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles go.Click
         For Each s As String In My.Settings.BlockedSites
             If url.Text.Contains(s) Then
-                browser.DocumentText = My.Resources.BlcKtext
+                browser.DocumentText = My.Resources.BlockText
                 Exit Sub
             End If
         Next

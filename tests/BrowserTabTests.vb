@@ -184,7 +184,7 @@ Public Class BrowserTabTests
         Assert.That(added() And Saved.BlockedSites.Count = 2)
         tab.url.Text = Page("banned", "Banned")
         tab.go.PerformClick()
-        Assert.That(tab.browser.DocumentText, Iz.EqualTo(Global_Browser.My.Resources.BlcKtext))
+        Assert.That(tab.browser.DocumentText, Iz.EqualTo(Global_Browser.My.Resources.BlockText))
         tab.url.Text = Page("b", "Page B")
         tab.go.PerformClick()
         Shows(tab, "Page B")
@@ -193,6 +193,6 @@ Public Class BrowserTabTests
         tab.url.Text = Page("blocked", "Blocked")
         tab.ToolStripButton6.PerformClick()
         Shows(tab, "Blocked")
-        Assert.That(tab.browser.DocumentText, Iz.EqualTo(Global_Browser.My.Resources.BlcKtext), "blocked after loading")
+        Assert.That(tab.browser.DocumentText, Iz.EqualTo(Global_Browser.My.Resources.BlockText), "blocked after loading")
     End Sub
 End Class

@@ -52,9 +52,9 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized string: the page shown in place of a blocked site.
         '''</summary>
-        Friend ReadOnly Property BlcKtext() As String
+        Friend ReadOnly Property BlockText() As String
             Get
-                Return ResourceManager.GetString("BlcKtext", resourceCulture)
+                Return ResourceManager.GetString("BlockText", resourceCulture)
             End Get
         End Property
 
