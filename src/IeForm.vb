@@ -257,8 +257,7 @@ Public Class IeForm
         ImageList1.Images.Clear()
         ImageList1.Images.Add(i)
         Dim bmp As Bitmap = CType(ImageList1.Images(0), Bitmap)
-        Dim ico As Icon = Icon.FromHandle(bmp.GetHicon)
-        Return ico
+        Return Icon.FromHandle(bmp.GetHicon)
     End Function
     Private Sub go_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles go.Click
         For Each s As String In My.Settings.BlockedSites
@@ -371,16 +370,13 @@ Public Class IeForm
         ' focus, so this is the Enter path for a search.
         If searcher.Text.Length <> 0 Then
             Me.searchSelector(searcher.Text, My.Settings.searchEngine)
-        Else
         End If
     End Sub
     Private Sub ToolStripSplitButton1_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.ButtonClick
         If searcher.Text.Length <> 0 Then
-            If searcher.Text = My.Settings.searchEngine Then
-            Else
+            If searcher.Text <> My.Settings.searchEngine Then
                 Me.searchSelector(searcher.Text, My.Settings.searchEngine)
             End If
-        Else
         End If
     End Sub
     ''' <summary>
